@@ -193,4 +193,17 @@ Public Class GameTests
         Assert.True(f.Visible)
         Assert.Equal("○", Cell(5))
     End Sub
+
+    <Fact>
+    Public Sub HowToPlay_OpensTheRules()
+        Press("やり方")
+        Dim rules = Application.OpenForms.OfType(Of Form2)().Single()
+        Try
+            Assert.True(rules.Visible)
+            Assert.Contains("次へ", rules.Controls("Label1").Text)
+            Assert.Contains("10点", rules.Controls("Label1").Text)
+        Finally
+            rules.Close()
+        End Try
+    End Sub
 End Class
