@@ -372,7 +372,11 @@ Public Class Form1
     Sub 完全に埋める()
 
         For i = 1 To 9
-
+            If 色(i) = 1 Then
+                Controls("b" & i).BackColor = Color.FromArgb(255, 192, 192)
+            Else
+                Controls("b" & i).BackColor = Color.FromArgb(192, 255, 255)
+            End If
         Next
 
     End Sub
@@ -380,7 +384,9 @@ Public Class Form1
 
         For i = 1 To 9
             ボタン(i) = ""
+            色(i) = 0
         Next
+        完全に埋める()
 
     End Sub
     Sub ボタンの表示を記憶()
