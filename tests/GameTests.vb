@@ -91,8 +91,9 @@ Public Class GameTests
         Dim cross = Enumerable.Range(1, 9).First(Function(n) Cell(n) = "×")
         Press("b" & cross)
         Assert.Equal("×", Cell(cross))
-        Press("b1")
-        Assert.Equal("○", Cell(1))
+        Dim empty = Enumerable.Range(1, 9).First(Function(n) Cell(n) = "")
+        Press("b" & empty)
+        Assert.Equal("○", Cell(empty))
     End Sub
 
     <Fact>
@@ -205,5 +206,22 @@ Public Class GameTests
         Finally
             rules.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AMarkThatCompletesTwoLinesScoresTwo_TheirCellsStayMarkedUntilTheNextBoard()
+        Dim pink = Drawing.Color.FromArgb(255, 192, 192), cell = Drawing.Color.FromArgb(192, 255, 255)
+        Board("8941", "562")
+        Press("b7")
+        Press("次へ")
+        Assert.Equal("2", Text("あなたの得点"))
+        For n = 1 To 9
+            Assert.Equal(If("78941".Contains(n), pink, cell), f.Controls("b" & n).BackColor)
+        Next
+        Press("次へ")
+        Assert.Equal("2", Text("回数"))
+        For n = 1 To 9
+            Assert.Equal(cell, f.Controls("b" & n).BackColor)
+        Next
     End Sub
 End Class
