@@ -58,9 +58,9 @@ Public Class Form1
             ボタンの表示を記憶()
 
             ' A point was scored on the previous press, so this press either starts the next round
-            ' or ends the game once someone reaches 10.
+            ' or ends the game once someone reaches 10 or more.
             If 得点判定.Text = 1 Then
-                If あなたの得点.Text <> 10 And 相手の得点.Text <> 10 Then
+                If あなたの得点.Text < 10 And 相手の得点.Text < 10 Then
                     得点判定.Text = 0
                     次へ.Text = "次へ ⇒"
                     完全に消す()
@@ -68,7 +68,7 @@ Public Class Form1
 
                 Else
 
-                    If あなたの得点.Text = 10 Then
+                    If あなたの得点.Text >= 10 Then
                         ' 64 shows the information icon and 16 the critical icon; End then closes
                         ' the whole program.
                         MsgBox("あなたの勝ち！", 64)
@@ -220,7 +220,7 @@ Public Class Form1
                         完全に埋める()
                     End If
                 Next
-                If b1.Text <> "" Then
+                If b1.Text <> "" And 得点判定.Text = 0 Then
                     If b2.Text <> "" Then
                         If b3.Text <> "" Then
                             If b4.Text <> "" Then
@@ -263,6 +263,8 @@ Public Class Form1
         相手の得点.Text = 0
         次へ.Text = "次へ ⇒"
         回数.Text = 1
+        得点判定.Text = 0
+        先攻.Text = "あなた"
 
 
     End Sub

@@ -45,6 +45,13 @@ Public Class GameTests
         Next
     End Sub
 
+    ''' <summary>The player completes the top row: a point, shown until the next press.</summary>
+    Private Sub ScoreAPoint()
+        Board("78", "")
+        Press("b9")
+        Press("次へ")
+    End Sub
+
     ''' <summary>Has the next MsgBox answered with the button of this caption.</summary>
     Private Sub Answer(caption As String)
         answered = False
@@ -129,9 +136,7 @@ Public Class GameTests
 
     <Fact>
     Public Sub APlayersLineScoresAPoint_CancelsTheCrossAndLocksTheCells()
-        Board("78", "")
-        Press("b9")
-        Press("次へ")
+        ScoreAPoint()
         Assert.Equal("1", Text("あなたの得点"))
         Assert.Equal("【あなたは +1点】 ⇒", Text("次へ"))
         Assert.Equal(0, Count("×"))
@@ -152,16 +157,25 @@ Public Class GameTests
     End Sub
 
     <Fact>
-    Public Sub AfterAPoint_TheNextRoundIsOpenedByTheComputerThenByThePlayer()
-        Board("78", "")
-        Press("b9")
+    Public Sub APointOnTheLastCellIsNoDraw_TheNextPressStartsTheNextRound()
+        Board("8412", "7956")
+        Press("b3")
         Press("次へ")
+        Assert.Equal({"1", "【あなたは +1点】 ⇒"}, {Text("あなたの得点"), Text("次へ")})
+        Press("次へ")
+        Dim empty = Enumerable.Range(1, 9).First(Function(n) Cell(n) = "")
+        Press("b" & empty)
+        Press("次へ")
+        Assert.Equal({"2", "○"}, {Text("回数"), Cell(empty)})
+    End Sub
+
+    <Fact>
+    Public Sub AfterAPoint_TheNextRoundIsOpenedByTheComputerThenByThePlayer()
+        ScoreAPoint()
         Press("次へ")
         Assert.Equal({"2", "相手"}, {Text("回数"), Text("先攻")})
         Assert.Equal({0, 1}, {Count("○"), Count("×")})
-        Board("78", "")
-        Press("b9")
-        Press("次へ")
+        ScoreAPoint()
         Press("次へ")
         Assert.Equal({"3", "あなた"}, {Text("回数"), Text("先攻")})
         Assert.Equal(0, Count("○") + Count("×"))
@@ -169,20 +183,22 @@ Public Class GameTests
 
     <Fact>
     Public Sub Abort_AnsweredNoChangesNothing_YesStartsTheGameAgain()
-        Board("78", "")
-        Press("b9")
+        ScoreAPoint()
         Press("次へ")
+        ScoreAPoint()
         Answer("No")
         Press("中止")
         Assert.True(answered)
-        Assert.Equal({"1", "【あなたは +1点】 ⇒"}, {Text("あなたの得点"), Text("次へ")})
+        Assert.Equal({"2", "2", "相手", "【あなたは +1点】 ⇒"}, {Text("あなたの得点"), Text("回数"), Text("先攻"), Text("次へ")})
         Answer("Yes")
         Press("中止")
         Assert.True(answered)
         Assert.Equal({"0", "0", "1", "あなた", "次へ ⇒"}, {Text("あなたの得点"), Text("相手の得点"), Text("回数"), Text("先攻"), Text("次へ")})
         Assert.Equal(0, Count("○") + Count("×"))
         Press("b5")
+        Press("次へ")
         Assert.Equal("○", Cell(5))
+        Assert.Equal({"1", "1"}, {Text("回数"), CStr(Count("×"))})
     End Sub
 
     <Fact>
