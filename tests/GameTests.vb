@@ -38,6 +38,10 @@ Public Class GameTests
         Return Enumerable.Range(1, 9).Count(Function(n) Cell(n) = mark)
     End Function
 
+    Private Function FirstCell(mark As String) As Integer
+        Return Enumerable.Range(1, 9).First(Function(n) Cell(n) = mark)
+    End Function
+
     ''' <summary>Lays out a position, for example Board("78", "5") for ○ in b7 b8 and × in b5.</summary>
     Private Sub Board(circles As String, crosses As String)
         For n = 1 To 9
@@ -95,10 +99,10 @@ Public Class GameTests
         Assert.Equal("○", Cell(5))
         Assert.Equal("", Cell(1))
         Press("次へ")
-        Dim cross = Enumerable.Range(1, 9).First(Function(n) Cell(n) = "×")
+        Dim cross = FirstCell("×")
         Press("b" & cross)
         Assert.Equal("×", Cell(cross))
-        Dim empty = Enumerable.Range(1, 9).First(Function(n) Cell(n) = "")
+        Dim empty = FirstCell("")
         Press("b" & empty)
         Assert.Equal("○", Cell(empty))
     End Sub
@@ -163,7 +167,7 @@ Public Class GameTests
         Press("次へ")
         Assert.Equal({"1", "【あなたは +1点】 ⇒"}, {Text("あなたの得点"), Text("次へ")})
         Press("次へ")
-        Dim empty = Enumerable.Range(1, 9).First(Function(n) Cell(n) = "")
+        Dim empty = FirstCell("")
         Press("b" & empty)
         Press("次へ")
         Assert.Equal({"2", "○"}, {Text("回数"), Cell(empty)})
