@@ -69,16 +69,15 @@ Public Class Form1
                 Else
 
                     If あなたの得点.Text >= 10 Then
-                        ' 64 shows the information icon and 16 the critical icon; End then closes
-                        ' the whole program.
-                        MsgBox("あなたの勝ち！", 64)
+                        ' End closes the whole program.
+                        MsgBox("あなたの勝ち！", vbInformation)
 
 
                         End
 
                     Else
 
-                        MsgBox("相手の勝ち！", 16)
+                        MsgBox("相手の勝ち！", vbCritical)
 
 
                         End
