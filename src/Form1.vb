@@ -123,7 +123,7 @@ Public Class Form1
                                         ' Once a cross is placed, the jump skips the blocking
                                         ' search and the random move, so only one cross goes down
                                         ' per turn.
-                                        GoTo 親
+                                        GoTo 得点を調べる
                                     End If
                                 Next
                             End If
@@ -147,7 +147,7 @@ Public Class Form1
                                 For m = 0 To 2
                                     If ボタン(ビンゴ(n, m)) = "" Then
                                         ボタン(ビンゴ(n, m)) = "×"
-                                        GoTo 親
+                                        GoTo 得点を調べる
                                     End If
                                 Next
                             End If
@@ -168,7 +168,7 @@ Public Class Form1
 
                                 If ボタン(n) = "" Then
                                     ボタン(n) = "×"
-                                    GoTo 親
+                                    GoTo 得点を調べる
                                 End If
                             Loop
                         End If
@@ -177,7 +177,7 @@ Public Class Form1
                 End If
 
 
-親:
+得点を調べる:
 
 
                 カウント = 0
