@@ -1,5 +1,5 @@
 ''' <summary>
-''' One test for each job of ../shared/jobs.md, through Form1 as the program shows it. Cells are
+''' One test for each job of the game, through Form1 as the program shows it. Cells are
 ''' numbered like a numeric keypad: 7 8 9 on top, 1 2 3 at the bottom.
 ''' </summary>
 Public Class GameTests
